@@ -82,10 +82,10 @@ Module Module1
 
 
             For Each sdftp In DirList
-                Form1.FolderList.Items.Add(sdftp.ToString)
+                Form1.FolderList.Items.Add(sdftp.Name)
 
-                Form1.HideDirList.Items.Add(sdftp.ToString)
-                GetDirList = GetDirList & vbNewLine & sdftp.ToString
+                Form1.HideDirList.Items.Add(sdftp.Name)
+                GetDirList = GetDirList & vbNewLine & sdftp.Name
             Next
 
             ' The first item is DrivePachHDD itself, so a drive with 5 folders gives 6 items and a
@@ -124,9 +124,9 @@ Module Module1
                 GetFileList = ""
                 Dim fl As System.IO.FileInfo
                 For Each fl In FileLists
-                    Form1.FileList.Items.Add(fl.ToString)
-                    Form1.HideFileList.Items.Add(fl.ToString)
-                    GetFileList = GetFileList & vbNewLine & fl.ToString
+                    Form1.FileList.Items.Add(fl.Name)
+                    Form1.HideFileList.Items.Add(fl.Name)
+                    GetFileList = GetFileList & vbNewLine & fl.Name
                 Next
 
                 ' From here on, the drive name is the current folder for navigation, counting and
@@ -157,9 +157,9 @@ Module Module1
                 GetRootDirList = ""
 
                 For Each pdf In DirListRoots
-                    Form1.FileList.Items.Add(pdf.ToString)
-                    Form1.HideFileList.Items.Add(pdf.ToString)
-                    GetRootDirList = GetRootDirList & vbNewLine & pdf.ToString
+                    Form1.FileList.Items.Add(pdf.Name)
+                    Form1.HideFileList.Items.Add(pdf.Name)
+                    GetRootDirList = GetRootDirList & vbNewLine & pdf.Name
                 Next
 
                 ' CountFolders is taken before the separator line is added, so file counts later
@@ -183,9 +183,9 @@ Module Module1
                 ' Тук е нормалната кодировка за листене на ФАЙЛОВЕ от избраната папка
                 Dim flo As System.IO.FileInfo
                 For Each flo In FileListsRoots
-                    GetFileList = GetFileList & vbNewLine & flo.ToString
-                    Form1.FileList.Items.Add(flo.ToString)
-                    Form1.HideFileList.Items.Add(flo.ToString)
+                    GetFileList = GetFileList & vbNewLine & flo.Name
+                    Form1.FileList.Items.Add(flo.Name)
+                    Form1.HideFileList.Items.Add(flo.Name)
                 Next
 
             End If
@@ -221,9 +221,9 @@ Module Module1
             GetRootDirList = ""
 
             For Each pdf In DirListRoots
-                Form1.FileList.Items.Add(pdf.ToString)
-                Form1.HideFileList.Items.Add(pdf.ToString)
-                GetRootDirList = GetRootDirList & vbNewLine & pdf.ToString
+                Form1.FileList.Items.Add(pdf.Name)
+                Form1.HideFileList.Items.Add(pdf.Name)
+                GetRootDirList = GetRootDirList & vbNewLine & pdf.Name
             Next
 
             CountFolders = Form1.FileList.Items.Count
@@ -242,9 +242,9 @@ Module Module1
             ' Тук е нормалната кодировка за листене на ФАЙЛОВЕ от избраната папка
             Dim flo As System.IO.FileInfo
             For Each flo In FileListsRoots
-                Form1.FileList.Items.Add(flo.ToString)
-                Form1.HideFileList.Items.Add(flo.ToString)
-                GetFileList = GetFileList & vbNewLine & flo.ToString
+                Form1.FileList.Items.Add(flo.Name)
+                Form1.HideFileList.Items.Add(flo.Name)
+                GetFileList = GetFileList & vbNewLine & flo.Name
             Next
             CountDir_and_Files()
         Else
@@ -300,9 +300,9 @@ Module Module1
             GetFileList = ""
             Dim fl As System.IO.FileInfo
             For Each fl In FileLists
-                Form1.FileList.Items.Add(fl.ToString)
-                Form1.HideFileList.Items.Add(fl.ToString)
-                GetFileList = GetFileList & vbNewLine & fl.ToString
+                Form1.FileList.Items.Add(fl.Name)
+                Form1.HideFileList.Items.Add(fl.Name)
+                GetFileList = GetFileList & vbNewLine & fl.Name
             Next
 
             ' No folders or separator line are listed at the root, so the counters must not
