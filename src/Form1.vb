@@ -79,7 +79,7 @@ Public Class Form1
             targetf = targetf & FolderList.Text
 
         Else
-            targetf = (targetf) & "\" & (FolderList.Text)
+            targetf = (targetf) & IO.Path.DirectorySeparatorChar & (FolderList.Text)
 
         End If
 
@@ -108,13 +108,13 @@ Public Class Form1
         ' This keeps the path from before this step, before targetf is extended below.
         targetfBef = targetf
 
-        ' At the drive root the name is appended directly; deeper paths get a backslash between
+        ' At the drive root the name is appended directly; deeper paths get the path separator between
         ' the parts.
         If (targetf = DrivePachHDD) Then
 
             targetf = targetf & FileList.Text
         Else
-            targetf = (targetf) & "\" & (FileList.Text)
+            targetf = (targetf) & IO.Path.DirectorySeparatorChar & (FileList.Text)
         End If
 
 

@@ -260,11 +260,11 @@ Module Module1
     Public Function NavigationBack() As Integer
 
         ' Drops the last path segment: "C:\Windows\System32" becomes "C:\Windows", and
-        ' "C:\Windows" becomes "C:". A bare "C:" plus a backslash equals DrivePachHDD, so it is
+        ' "C:\Windows" becomes "C:". A bare "C:" plus the separator equals DrivePachHDD, so it is
         ' left as is and treated as the root.
-        If (targetf + "\") <> DrivePachHDD Then
+        If (targetf + IO.Path.DirectorySeparatorChar) <> DrivePachHDD Then
             Dim combine As String = targetf
-            Dim rep As String = combine.Substring(0, combine.LastIndexOf("\"))
+            Dim rep As String = combine.Substring(0, combine.LastIndexOf(IO.Path.DirectorySeparatorChar))
             targetf = rep
         End If
         Form1.txtTarget.Text = targetf
@@ -278,7 +278,7 @@ Module Module1
     Public Function refreshNavigation() As Integer
 
         ' ---- IF RETURN ROOT(DISK.drive) ----
-        If (targetf = DrivePachHDD) Or (targetf + "\") = DrivePachHDD Then
+        If (targetf = DrivePachHDD) Or (targetf + IO.Path.DirectorySeparatorChar) = DrivePachHDD Then
 
             ' Get & load file list from [ :DRIVE (HDD) ]
             On Error Resume Next
@@ -289,7 +289,7 @@ Module Module1
             Dim FileLists As IO.FileInfo()
 
             ' The root is matched both as "C:\" and as "C:", because stepping back from a
-            ' first-level folder leaves the form without the backslash. Only files are listed
+            ' first-level folder leaves the form without the separator. Only files are listed
             ' here.
             LoadData = New IO.DirectoryInfo(DrivePachHDD)
             FileLists = LoadData.GetFiles(Form1.FileTypeList.Text)
@@ -329,7 +329,7 @@ Module Module1
 
         If Form1.FileTypeList.Text = "*.*" Then
 
-            If (targetf = DrivePachHDD) Or (targetf + "\") = DrivePachHDD Then
+            If (targetf = DrivePachHDD) Or (targetf + IO.Path.DirectorySeparatorChar) = DrivePachHDD Then
 
                 ' At the drive root only files are listed, with no separator line and CountFolders
                 ' at 0, so nothing extra is subtracted.
@@ -356,7 +356,7 @@ Module Module1
         Else
 
             ' CountFiles is not recomputed here. It keeps the value from the last "*.*" listing.
-            If (targetf = DrivePachHDD) Or (targetf + "\") = DrivePachHDD Then
+            If (targetf = DrivePachHDD) Or (targetf + IO.Path.DirectorySeparatorChar) = DrivePachHDD Then
 
                 CountSpecificFiles = Form1.FileList.Items.Count - CountFolders
 
@@ -386,7 +386,7 @@ Module Module1
 
         DirSize()
 
-        If (targetf = DrivePachHDD) Or (targetf + "\") = DrivePachHDD Then
+        If (targetf = DrivePachHDD) Or (targetf + IO.Path.DirectorySeparatorChar) = DrivePachHDD Then
 
             ' At the root the report takes its folder list from GetDirList, so any subfolder list
             ' left from earlier is cleared.
@@ -424,7 +424,7 @@ Module Module1
 
         savetext = savetext & " = = = ПАПКИ = = = : " & vbNewLine
 
-        If Not (targetf + "\") = DrivePachHDD And Not targetf = DrivePachHDD Then
+        If Not (targetf + IO.Path.DirectorySeparatorChar) = DrivePachHDD And Not targetf = DrivePachHDD Then
 
             savetext = savetext & GetRootDirList + vbNewLine
 
@@ -528,7 +528,7 @@ Module Module1
 
         ' Drive roots are skipped and Label5 keeps its previous text. Only subfolders are
         ' measured.
-        If (targetf + "\") <> DrivePachHDD And targetf <> DrivePachHDD Then
+        If (targetf + IO.Path.DirectorySeparatorChar) <> DrivePachHDD And targetf <> DrivePachHDD Then
 
             If IO.Directory.Exists(targetf) Then
                 Dim dirc As IO.DirectoryInfo
@@ -583,7 +583,7 @@ Module Module1
 
         If targetf <> "" Then
 
-            Path0 = targetf + "\" + Form1.FileList.Text
+            Path0 = targetf + IO.Path.DirectorySeparatorChar + Form1.FileList.Text
             ' Only existing files pass this check. A folder name or the separator line does not.
             If IO.File.Exists(Path0) = True Then
 
