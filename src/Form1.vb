@@ -61,6 +61,7 @@ Public Class Form1
 
         End If
 
+        DateTimeSet()
         ToolDate1.Text = (dateget)
 
     End Sub

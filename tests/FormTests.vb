@@ -85,6 +85,14 @@ Public Class FormTests
         Assert.Equal({"KB", "MB", "GB"}, Main.SizeOption.Items.Cast(Of String)())
         Assert.Equal("MB", Main.SizeOption.Text)
         Assert.Contains("/", Main.DriversList.Items.Cast(Of String)())
+        ' Another test may have changed the status bar or set the date, so the date is checked on a
+        ' fresh load, from the unset date the program starts with.
+        Main.Close()
+        dateget = Nothing
+        Dim fresh As Form1 = Files_Info_view.My.MyProject.Forms.Form1
+        fresh.Show()
+        Assert.Equal(Date.Today.ToString("dd.MM.yyyy"), fresh.ToolDate1.Text)
+        fresh.Close()
     End Sub
 
     <Fact>
