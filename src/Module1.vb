@@ -148,6 +148,8 @@ Module Module1
                 Dim LoadDirRoots As IO.DirectoryInfo
                 Dim DirListRoots As IO.DirectoryInfo()
 
+                ' A folder that can't be read is listed empty.
+                On Error Resume Next
                 ' DrivePachHDD ends in a backslash, so "C:\" + "Windows" gives "C:\Windows".
                 LoadDirRoots = New IO.DirectoryInfo(DrivePachHDD + Form1.FolderList.Text)
                 DirListRoots = LoadDirRoots.GetDirectories()
@@ -206,6 +208,8 @@ Module Module1
         ' and restores targetfBef. So targetfBef must hold the last good folder before targetf is
         ' changed.
         If (IO.Directory.Exists(targetf)) Then
+            ' A folder that can't be read is listed empty.
+            On Error Resume Next
 
             Form1.FileList.Items.Clear()
             Form1.HideFileList.Items.Clear()

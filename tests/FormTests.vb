@@ -74,6 +74,28 @@ Public Class FormTests
         Return String.Join(",", items.OrderBy(Function(s) s, StringComparer.Ordinal))
     End Function
 
+    ' A folder that no one but root may read.
+    Private Function Shut(ByVal folder As String) As String
+        Directory.CreateDirectory(Root & folder)
+        Process.Start("chmod", "000 " & Root & folder).WaitForExit()
+        Return folder
+    End Function
+
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function setfsuid(ByVal fsuid As Integer) As Integer
+    End Function
+
+    ' Runs a step on this thread as user nobody would, without root's right to read and write
+    ' every folder.
+    Private Shared Sub AsOtherUser(ByVal [step] As Action)
+        setfsuid(65534)
+        Try
+            [step]()
+        Finally
+            setfsuid(0)
+        End Try
+    End Sub
+
     Private Function Counts() As String()
         Return {Main.Label2.Text, Main.Label3.Text, Main.Label4.Text}
     End Function
@@ -254,12 +276,23 @@ Public Class FormTests
     <Fact>
     Public Sub OpeningASubfolderFromTheContentsList()
         LoadDrive("music", "live")
+        Shut("music/live/inner/shut")
         Assert.Equal("inner|deep.txt", Shown(Main.FileList))
         Assert.Equal(Root & "music/live", Main.txtTarget.Text)
         Assert.Equal({"1", "1", "1"}, Counts())
         DoubleClick(Main.FileList, "deep.txt")
         Assert.Equal("inner|deep.txt", Shown(Main.FileList))
         Assert.Equal(Root & "music/live", targetf)
+        ' A folder that can't be read opens empty, from either list.
+        DoubleClick(Main.FileList, "inner")
+        AsOtherUser(Sub() DoubleClick(Main.FileList, "shut"))
+        Assert.Equal("|", Shown(Main.FileList))
+        Assert.Equal(Root & "music/live/inner/shut", Main.txtTarget.Text)
+        Shut("shut")
+        Main.btnLoad.PerformClick()
+        AsOtherUser(Sub() DoubleClick(Main.FolderList, "shut"))
+        Assert.Equal("|", Shown(Main.FileList))
+        Assert.Equal(Root & "shut", Main.txtTarget.Text)
     End Sub
 
     <Fact>
