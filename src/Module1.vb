@@ -539,9 +539,9 @@ Module Module1
                 Dim dirci As IO.FileInfo()
 
                 dirc = New IO.DirectoryInfo(targetf)
-                ' AllDirectories includes files in every subfolder, so the total covers the whole
-                ' tree.
-                dirci = dirc.GetFiles("*.*", System.IO.SearchOption.AllDirectories)
+                ' GetReadableFiles includes files in every subfolder, so the total covers the whole
+                ' tree but for the subfolders that can't be read.
+                dirci = GetReadableFiles(dirc)
 
                 Dim SizecountFull As Long = 0, fic As IO.FileInfo
                 For Each fic In dirci
@@ -576,6 +576,21 @@ Module Module1
             End If
 
         End If
+
+    End Function
+
+    ' Lists the files of a folder and of all its subfolders, skipping the folders that can't be read.
+    Public Function GetReadableFiles(ByVal dirc As IO.DirectoryInfo) As IO.FileInfo()
+
+        Dim found As New List(Of IO.FileInfo)
+        Try
+            found.AddRange(dirc.GetFiles("*.*"))
+            For Each subdir As IO.DirectoryInfo In dirc.GetDirectories()
+                found.AddRange(GetReadableFiles(subdir))
+            Next
+        Catch ex As UnauthorizedAccessException
+        End Try
+        Return found.ToArray()
 
     End Function
 

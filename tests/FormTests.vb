@@ -166,9 +166,10 @@ Public Class FormTests
 
     <Fact>
     Public Sub FolderSizeCountsSubfoldersAndSkipsTheRoot()
+        Shut("music/shut")
         LoadDrive("music")
         Main.SizeOption.SelectedItem = "KB"
-        Main.Button1.PerformClick()
+        AsOtherUser(AddressOf Main.Button1.PerformClick)
         Assert.Equal("768.00 KB", Main.Label5.Text)
         Main.SizeOption.SelectedItem = "MB"
         Main.Button1.PerformClick()
