@@ -55,6 +55,9 @@ Public Class Form1
         CountFolders = 0
 
 
+        ' Without the right to make the folder the program still starts; savedata then says that
+        ' nothing was saved.
+        On Error Resume Next
         If My.Computer.FileSystem.DirectoryExists("C:\F&F_viewer") Then
         Else
             MkDir("C:\F&F_viewer")

@@ -466,7 +466,12 @@ Module Module1
         writedata.WriteLine(savetext)
         writedata.Close()
 
-        MsgBox("Файла е записан в C:\F&F_viewer  !", MsgBoxStyle.Information, "F&F Viewer")
+        ' Any error skipped above means that the report was not written.
+        If Err.Number <> 0 Then
+            MsgBox("Файла не е записан в C:\F&F_viewer  !", MsgBoxStyle.Critical, "F&F Viewer")
+        Else
+            MsgBox("Файла е записан в C:\F&F_viewer  !", MsgBoxStyle.Information, "F&F Viewer")
+        End If
 
     End Function
 

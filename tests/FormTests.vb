@@ -12,6 +12,7 @@ Public Class FormTests
     ' and clicks its button.
     Private WithEvents Closer As New Timer With {.Interval = 100}
     Private ReadOnly Captions As New List(Of String)
+    Private ReadOnly Messages As New List(Of String)
     Private ReportName As String
 
     Public Sub New()
@@ -42,6 +43,7 @@ Public Class FormTests
                 box.BeginInvoke(New Action(AddressOf DirectCast(box, Form2).btnSave.PerformClick))
             ElseIf box IsNot Main Then
                 Captions.Add(box.Text)
+                Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(box)))
                 box.Close()
             End If
         Next
@@ -109,10 +111,12 @@ Public Class FormTests
         Assert.Contains("/", Main.DriversList.Items.Cast(Of String)())
         ' Another test may have changed the status bar or set the date, so the date is checked on a
         ' fresh load, from the unset date the program starts with.
+        ' It starts too where the report folder can't be made.
         Main.Close()
         dateget = Nothing
+        If Directory.Exists("C:\F&F_viewer") Then Directory.Delete("C:\F&F_viewer")
         Dim fresh As Form1 = Files_Info_view.My.MyProject.Forms.Form1
-        fresh.Show()
+        AsOtherUser(AddressOf fresh.Show)
         Assert.Equal(Date.Today.ToString("dd.MM.yyyy"), fresh.ToolDate1.Text)
         fresh.Close()
     End Sub
@@ -235,6 +239,10 @@ Public Class FormTests
         Assert.Contains(" = = = ПАПКИ = = = : " & vbNewLine & vbNewLine & "live" & vbNewLine & " = = = ФАЙЛОВЕ = = = : ", report)
         Assert.Contains(vbNewLine & "notes.txt", report)
         Assert.Contains(vbNewLine & "song.mp3", report)
+        ' A name in a folder that isn't there can't be written, and the box says so.
+        ReportName = "missing/report"
+        Main.SaveFileFolderList.PerformClick()
+        Assert.Equal({"Файла е записан в C:\F&F_viewer  !", "Файла не е записан в C:\F&F_viewer  !"}, Messages)
     End Sub
 
     <Fact>
