@@ -408,7 +408,8 @@ Module Module1
 
         ' - Големина на Разгледаната директория
 
-        savetext = savetext & "Размер на директория: " & targetf & " " & Form1.Label5.Text & vbNewLine
+        ' Label05 names the folder that DirSize last measured, as the drive root is not measured.
+        savetext = savetext & "Размер на директория: " & Form1.Label05.Text & " " & Form1.Label5.Text & vbNewLine
 
         ' - Намерен брой Папки / Файлове
 

@@ -247,8 +247,12 @@ Public Class FormTests
 
     <Fact>
     Public Sub SaveMenuItemWritesTheDriveReport()
-        LoadDrive(Root)
+        LoadDrive("music")
+        Main.Button1.PerformClick()
+        DoubleClick(Main.FolderList, Root)
         Dim report As String = SaveReport(AddressOf Main.SaveInfomenuToolStripMenuItem.PerformClick)
+        ' The root is not measured, so the size is the folder's that was.
+        Assert.Contains("Размер на директория: " & Root & "music 0.75 MB" & vbNewLine, report)
         Assert.Contains("Папки в " & Root & ".......... 2" & vbNewLine, report)
         Assert.Contains("ФАЙЛОВЕ [ " & Root & " ] ......... 2" & vbNewLine, report)
         Assert.Matches(" = = = ПАПКИ = = = : \r?\n\r?\n(music\r?\nphotos|photos\r?\nmusic)\r?\n", report)
