@@ -387,6 +387,10 @@ Module Module1
         DateTimeSet()
 
         setName()
+        ' A suffix that an earlier report of the same name already has is drawn again.
+        Do While IO.File.Exists("C:\F&F_viewer\" + PutFileName + "--" + NameGenerateFile + ".txt")
+            setName()
+        Loop
 
         DirSize()
 
@@ -461,8 +465,8 @@ Module Module1
         End If
 
         ' The name is PutFileName, "--", the four digits from setName and ".txt", e.g.
-        ' "report--0417.txt". There are only 10,000 possible suffixes, and a repeated name
-        ' overwrites the earlier report.
+        ' "report--0417.txt". A suffix already taken was drawn again above, so no earlier report
+        ' is overwritten.
         Dim writedata As IO.StreamWriter = New IO.StreamWriter("C:\F&F_viewer\" + PutFileName + "--" + NameGenerateFile + ".txt")
         writedata.WriteLine(savetext)
         writedata.Close()
@@ -644,10 +648,10 @@ Module Module1
     Public Function CopySubDirName() As Integer
 
         ' Adding a slash makes GetDirectoryName return the folder itself rather than its parent,
-        ' e.g. "C:\Windows/" gives "C:\Windows". targetf keeps the added slash after this call.
-        targetf = targetf + "/"
+        ' e.g. "C:\Windows/" gives "C:\Windows". targetf itself stays as it is.
+        Dim slashed As String = targetf + "/"
 
-        Dim c As String = IO.Path.GetDirectoryName(targetf)
+        Dim c As String = IO.Path.GetDirectoryName(slashed)
         Clipboard.SetText(c)
 
     End Function
