@@ -78,14 +78,14 @@ Module Module1
             Form1.HideDirList.Items.Add(DrivePachHDD)
 
             GetDirList = ""
-            Dim sdftp As System.IO.DirectoryInfo
+            Dim subdir As System.IO.DirectoryInfo
 
 
-            For Each sdftp In DirList
-                Form1.FolderList.Items.Add(sdftp.Name)
+            For Each subdir In DirList
+                Form1.FolderList.Items.Add(subdir.Name)
 
-                Form1.HideDirList.Items.Add(sdftp.Name)
-                GetDirList = GetDirList & vbNewLine & sdftp.Name
+                Form1.HideDirList.Items.Add(subdir.Name)
+                GetDirList = GetDirList & vbNewLine & subdir.Name
             Next
 
             ' The first item is DrivePachHDD itself, so a drive with 5 folders gives 6 items and a
@@ -154,14 +154,14 @@ Module Module1
                 LoadDirRoots = New IO.DirectoryInfo(DrivePachHDD + Form1.FolderList.Text)
                 DirListRoots = LoadDirRoots.GetDirectories()
 
-                Dim pdf As System.IO.DirectoryInfo
+                Dim subdir As System.IO.DirectoryInfo
 
                 GetRootDirList = ""
 
-                For Each pdf In DirListRoots
-                    Form1.FileList.Items.Add(pdf.Name)
-                    Form1.HideFileList.Items.Add(pdf.Name)
-                    GetRootDirList = GetRootDirList & vbNewLine & pdf.Name
+                For Each subdir In DirListRoots
+                    Form1.FileList.Items.Add(subdir.Name)
+                    Form1.HideFileList.Items.Add(subdir.Name)
+                    GetRootDirList = GetRootDirList & vbNewLine & subdir.Name
                 Next
 
                 ' CountFolders is taken before the separator line is added, so file counts later
@@ -220,14 +220,14 @@ Module Module1
             LoadDirRoots = New IO.DirectoryInfo(targetf)
             DirListRoots = LoadDirRoots.GetDirectories()
 
-            Dim pdf As System.IO.DirectoryInfo
+            Dim subdir As System.IO.DirectoryInfo
 
             GetRootDirList = ""
 
-            For Each pdf In DirListRoots
-                Form1.FileList.Items.Add(pdf.Name)
-                Form1.HideFileList.Items.Add(pdf.Name)
-                GetRootDirList = GetRootDirList & vbNewLine & pdf.Name
+            For Each subdir In DirListRoots
+                Form1.FileList.Items.Add(subdir.Name)
+                Form1.HideFileList.Items.Add(subdir.Name)
+                GetRootDirList = GetRootDirList & vbNewLine & subdir.Name
             Next
 
             CountFolders = Form1.FileList.Items.Count
@@ -707,16 +707,16 @@ Module Module1
 
         ' - The dir_default_list : -
 
-        Dim GetDefaultFileList As String
+        Dim GetDefaultDirList As String
         ' Folders are filtered the same way, starting from HideDirList.
         Dim TotalListBoxItems As Integer = (Form1.HideDirList.Items.Count - 1)
         Dim ListItemsStart As Integer = 0
         For i As Integer = ListItemsStart To TotalListBoxItems
-            GetDefaultFileList = Form1.HideDirList.Items.Item(i)
+            GetDefaultDirList = Form1.HideDirList.Items.Item(i)
 
-            If (InStr(GetDefaultFileList.ToLower, SearchText.ToLower)) Then
+            If (InStr(GetDefaultDirList.ToLower, SearchText.ToLower)) Then
 
-                Form1.FolderList.Items.Add(GetDefaultFileList)
+                Form1.FolderList.Items.Add(GetDefaultDirList)
                 Form1.txtSearch.ForeColor = Color.Black
                 Form1.txtSearch.BackColor = Color.White
 
