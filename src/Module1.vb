@@ -753,28 +753,28 @@ Module Module1
         'free hdd size hddfreespace
         'total hdd size hddtotalsize
 
-        Dim hddusedsizeBTY As String = (hddusedsize / 1024 / 1024 / 1024)
+        Dim hddusedsizeGB As String = (hddusedsize / 1024 / 1024 / 1024)
         ' Bytes become GB by dividing by 1024 three times, so 536,870,912,000 bytes gives 500.00
         ' GB.
-        Dim hddfreespaceBYT As String = (hddfreespace / 1024 / 1024 / 1024)
-        Dim hddtotalsizeBYT As String = (hddtotalsize / 1024 / 1024 / 1024)
+        Dim hddfreespaceGB As String = (hddfreespace / 1024 / 1024 / 1024)
+        Dim hddtotalsizeGB As String = (hddtotalsize / 1024 / 1024 / 1024)
 
         DecimalNumber2 = hddPercent
         hddPercent = FormatNumber(DecimalNumber2, 2)
 
-        DecimalNumber4 = hddusedsizeBTY
-        hddusedsizeBTY = FormatNumber(DecimalNumber4, 2)
+        DecimalNumber4 = hddusedsizeGB
+        hddusedsizeGB = FormatNumber(DecimalNumber4, 2)
 
-        DecimalNumber5 = hddfreespaceBYT
-        hddfreespaceBYT = FormatNumber(DecimalNumber5, 2)
+        DecimalNumber5 = hddfreespaceGB
+        hddfreespaceGB = FormatNumber(DecimalNumber5, 2)
 
-        DecimalNumber6 = hddtotalsizeBYT
-        hddtotalsizeBYT = FormatNumber(DecimalNumber6, 2)
+        DecimalNumber6 = hddtotalsizeGB
+        hddtotalsizeGB = FormatNumber(DecimalNumber6, 2)
 
         ' The bar takes the used percentage as a number converted from its two-decimal text, e.g.
         ' "75.00".
         Form1.ProgressBar1.Value = hddPercent
-        Form1.LabelUsedPercent.Text = hddPercent & " % ( " & hddusedsizeBTY & " GB )"
+        Form1.LabelUsedPercent.Text = hddPercent & " % ( " & hddusedsizeGB & " GB )"
 
         ' The free percentage is computed on its own rather than as 100 minus the used percentage.
         ' For example, 125 GB free of 500 GB gives 25.00.
@@ -783,9 +783,9 @@ Module Module1
         DecimalNumber3 = hddPercentFree
         hddPercentFree = FormatNumber(DecimalNumber3, 2)
 
-        Form1.LabelFreePercent.Text = hddPercentFree & " % ( " & hddfreespaceBYT & " GB )"
+        Form1.LabelFreePercent.Text = hddPercentFree & " % ( " & hddfreespaceGB & " GB )"
 
-        Form1.LabelTotalSpace.Text = hddtotalsizeBYT & " GB"
+        Form1.LabelTotalSpace.Text = hddtotalsizeGB & " GB"
 
     End Function
 
