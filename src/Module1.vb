@@ -15,12 +15,6 @@ Module Module1
     Public NameGenerateFile As String
     Public PutFileName As String
     Public SizeDirFull As String
-    Public DecimalNumber1 As String
-    Public DecimalNumber2 As String
-    Public DecimalNumber3 As String
-    Public DecimalNumber4 As String
-    Public DecimalNumber5 As String
-    Public DecimalNumber6 As String
     ''' <summary>
     ''' These counters are strings. Arithmetic on them relies on implicit conversion between text
     ''' and numbers.
@@ -267,9 +261,7 @@ Module Module1
         ' "C:\Windows" becomes "C:". A bare "C:" plus the separator equals DrivePachHDD, so it is
         ' left as is and treated as the root.
         If (targetf + IO.Path.DirectorySeparatorChar) <> DrivePachHDD Then
-            Dim combine As String = targetf
-            Dim rep As String = combine.Substring(0, combine.LastIndexOf(IO.Path.DirectorySeparatorChar))
-            targetf = rep
+            targetf = targetf.Substring(0, targetf.LastIndexOf(IO.Path.DirectorySeparatorChar))
         End If
         Form1.txtTarget.Text = targetf
 
@@ -578,8 +570,7 @@ Module Module1
 
                 End Select
 
-                DecimalNumber1 = SizeDirFull
-                SizeDirFull = FormatNumber(DecimalNumber1, 2)
+                SizeDirFull = FormatNumber(SizeDirFull, 2)
 
                 Form1.Label5.Text = SizeDirFull & " " & Form1.SizeOption.Text
 
@@ -670,8 +661,7 @@ Module Module1
         ' HideFileList holds the unfiltered listing, so each search starts from the full set
         ' rather than from the previous result.
         Dim TotalListBoxItems As Integer = (Form1.HideFileList.Items.Count - 1)
-        Dim ListItemsStart As Integer = 0
-        For i As Integer = ListItemsStart To TotalListBoxItems
+        For i As Integer = 0 To TotalListBoxItems
             GetDefaultFileList = Form1.HideFileList.Items.Item(i)
 
             ' This is a case-insensitive substring match. InStr returns 0 when the text is absent,
@@ -710,8 +700,7 @@ Module Module1
         Dim GetDefaultDirList As String
         ' Folders are filtered the same way, starting from HideDirList.
         Dim TotalListBoxItems As Integer = (Form1.HideDirList.Items.Count - 1)
-        Dim ListItemsStart As Integer = 0
-        For i As Integer = ListItemsStart To TotalListBoxItems
+        For i As Integer = 0 To TotalListBoxItems
             GetDefaultDirList = Form1.HideDirList.Items.Item(i)
 
             If (InStr(GetDefaultDirList.ToLower, SearchText.ToLower)) Then
@@ -759,17 +748,13 @@ Module Module1
         Dim hddfreespaceGB As String = (hddfreespace / 1024 / 1024 / 1024)
         Dim hddtotalsizeGB As String = (hddtotalsize / 1024 / 1024 / 1024)
 
-        DecimalNumber2 = hddPercent
-        hddPercent = FormatNumber(DecimalNumber2, 2)
+        hddPercent = FormatNumber(hddPercent, 2)
 
-        DecimalNumber4 = hddusedsizeGB
-        hddusedsizeGB = FormatNumber(DecimalNumber4, 2)
+        hddusedsizeGB = FormatNumber(hddusedsizeGB, 2)
 
-        DecimalNumber5 = hddfreespaceGB
-        hddfreespaceGB = FormatNumber(DecimalNumber5, 2)
+        hddfreespaceGB = FormatNumber(hddfreespaceGB, 2)
 
-        DecimalNumber6 = hddtotalsizeGB
-        hddtotalsizeGB = FormatNumber(DecimalNumber6, 2)
+        hddtotalsizeGB = FormatNumber(hddtotalsizeGB, 2)
 
         ' The bar takes the used percentage as a number converted from its two-decimal text, e.g.
         ' "75.00".
@@ -780,8 +765,7 @@ Module Module1
         ' For example, 125 GB free of 500 GB gives 25.00.
         hddPercentFree = (hddfreespace * 100) / hddtotalsize
 
-        DecimalNumber3 = hddPercentFree
-        hddPercentFree = FormatNumber(DecimalNumber3, 2)
+        hddPercentFree = FormatNumber(hddPercentFree, 2)
 
         Form1.LabelFreePercent.Text = hddPercentFree & " % ( " & hddfreespaceGB & " GB )"
 
