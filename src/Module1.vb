@@ -170,7 +170,6 @@ Module Module1
                 Dim LoadDataRoots As IO.DirectoryInfo
                 Dim FileListsRoots As IO.FileInfo()
 
-                On Error Resume Next
                 LoadDataRoots = New IO.DirectoryInfo(DrivePachHDD + Form1.FolderList.Text)
                 FileListsRoots = LoadDataRoots.GetFiles(Form1.FileTypeList.Text)
 
@@ -305,7 +304,6 @@ Module Module1
             ' subtract any.
             CountFolders = 0
             ' Puts targetf back into drive form, e.g. "C:" becomes "C:\".
-            targetf = Form1.DriversList.Text
             targetf = Form1.DriversList.Text
             CountDir_and_Files()
 
